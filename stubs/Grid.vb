@@ -1,5 +1,5 @@
 ' Stands in for the grid library that src/ imports, which can't be had here: WinForms'
-' DataGridView, bound to the DataTable's DataView, does the real work.
+' DataGridView, filled from the DataTable's DataView, does the real work.
 Namespace Syncfusion.Windows.Forms.Grid
 
     Public Class GridCutPasteEventArgs
