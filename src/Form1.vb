@@ -74,7 +74,7 @@ Public Class Form1
        End Sub
 
        Private Sub TableModel_ClipboardCopy(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCutPasteEventArgs)
-           Dim index As Integer = CType(gridGroupingControl1.Table, Table).CurrentRecord.GetSourceIndex()
+           Dim index As Integer = CType(gridGroupingControl1.Table, Table).Records.IndexOf(CType(gridGroupingControl1.Table, Table).CurrentRecord)
            copiedrecord = CType(gridGroupingControl1.Table, Table).Records(index)
            ' Cleared so that text from an earlier copy is not carried over.
            value = String.Empty
@@ -134,12 +134,12 @@ Public Class Form1
            dt.Columns.Add("EMI")
            For i As Integer = 0 To 99
                Dim row As DataRow = dt.NewRow()
-               row(0) = name1(r.Next(0, 5))
+               row(0) = name1(r.Next(0, 6))
                row(1) = "E" & CStr(r.Next(30))
                row(2) = New DateTime(2012, 5, 23)
-               row(3) = country(r.Next(0, 5))
-               row(4) = city(r.Next(0, 5))
-               row(5) = scountry(r.Next(0, 5))
+               row(3) = country(r.Next(0, 6))
+               row(4) = city(r.Next(0, 6))
+               row(5) = scountry(r.Next(0, 6))
                row(6) = r.Next(1000, 2000)
                ' The outer upper bound is the inner draw plus 10, so the postal code is 0 or more
                ' and below that sum; an inner draw of 600050 gives a value from 0 to 600059.

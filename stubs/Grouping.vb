@@ -16,24 +16,45 @@ Namespace Syncfusion.Grouping
             End Get
         End Property
 
-        ' The record of the DataTable's row at index.
-        Public ReadOnly Property Records(ByVal index As Integer) As Record
+        ' The records in the order the grid shows them.
+        Public ReadOnly Property Records As RecordsInTableCollection
             Get
-                Return New Record(grid.DataSource.Rows(index))
+                Return New RecordsInTableCollection(grid)
             End Get
         End Property
     End Class
 
+    Public Class RecordsInTableCollection
+        Private ReadOnly grid As Syncfusion.Windows.Forms.Grid.Grouping.GridGroupingControl
+
+        Friend Sub New(ByVal grid As Syncfusion.Windows.Forms.Grid.Grouping.GridGroupingControl)
+            Me.grid = grid
+        End Sub
+
+        ' The record of the grid's row at index.
+        Default Public ReadOnly Property Item(ByVal index As Integer) As Record
+            Get
+                Return New Record(CType(grid.Rows(index).Tag, DataRow))
+            End Get
+        End Property
+
+        ' The index of the grid's row that shows the record.
+        Public Function IndexOf(ByVal record As Record) As Integer
+            For Each row As DataGridViewRow In grid.Rows
+                If row.Tag Is record.row Then
+                    Return row.Index
+                End If
+            Next
+            Return -1
+        End Function
+    End Class
+
     Public Class Record
-        Private ReadOnly row As DataRow
+        Friend ReadOnly row As DataRow
 
         Friend Sub New(ByVal row As DataRow)
             Me.row = row
         End Sub
-
-        Public Function GetSourceIndex() As Integer
-            Return row.Table.Rows.IndexOf(row)
-        End Function
 
         Public Function GetValue(ByVal name As String) As Object
             Return row(name)
