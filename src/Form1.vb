@@ -69,13 +69,13 @@ Public Class Form1
            Do While vrenum.MoveNext()
                Dim col As GridVisibleColumnDescriptor = vrenum.Current
                Dim val As String = copiedrecord.GetValue(col.Name).ToString()
-               CType(gridGroupingControl1.Table, Table).CurrentRecord.SetValue(col.Name, val)
+               gridGroupingControl1.Table.CurrentRecord.SetValue(col.Name, val)
            Loop
        End Sub
 
        Private Sub TableModel_ClipboardCopy(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCutPasteEventArgs)
-           Dim index As Integer = CType(gridGroupingControl1.Table, Table).Records.IndexOf(CType(gridGroupingControl1.Table, Table).CurrentRecord)
-           copiedrecord = CType(gridGroupingControl1.Table, Table).Records(index)
+           Dim index As Integer = gridGroupingControl1.Table.Records.IndexOf(gridGroupingControl1.Table.CurrentRecord)
+           copiedrecord = gridGroupingControl1.Table.Records(index)
            ' Cleared so that text from an earlier copy is not carried over.
            value = String.Empty
            Dim venum As GridVisibleColumnDescriptorCollectionEnumerator = gridGroupingControl1.TableDescriptor.VisibleColumns.GetEnumerator()
@@ -83,7 +83,7 @@ Public Class Form1
                Dim col As GridVisibleColumnDescriptor = venum.Current
                ' Each value is followed by a tab, including the last, so the clipboard text ends
                ' with a tab.
-               value &= CType(gridGroupingControl1.Table, Table).Records(index).GetValue(col.Name).ToString() & ControlChars.Tab
+               value &= gridGroupingControl1.Table.Records(index).GetValue(col.Name).ToString() & ControlChars.Tab
            Loop
            ' Passing True keeps the text on the clipboard after the application exits.
            Clipboard.SetDataObject(New DataObject(value), True)
