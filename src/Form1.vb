@@ -16,7 +16,7 @@ Public Class Form1
 
        Dim copiedrecord As Record
 
-       Dim name1() As String = {"John", "Peter", "Smith", "Jay", "Krish", "Mike"}
+       Dim names() As String = {"John", "Peter", "Smith", "Jay", "Krish", "Mike"}
        Dim country() As String = {"UK", "USA", "Pune", "India", "China", "England"}
        Dim city() As String = {"Graz", "Resende", "Bruxelles", "Aires", "Rio de janeiro", "Campinas"}
        Dim scountry() As String = {"Brazil", "Belgium", "Austria", "Argentina", "France", "Beiging"}
@@ -134,7 +134,7 @@ Public Class Form1
            dt.Columns.Add("EMI")
            For i As Integer = 0 To 99
                Dim row As DataRow = dt.NewRow()
-               row(0) = name1(r.Next(0, 6))
+               row(0) = names(r.Next(0, 6))
                row(1) = "E" & CStr(r.Next(30))
                row(2) = New DateTime(2012, 5, 23)
                row(3) = country(r.Next(0, 6))
